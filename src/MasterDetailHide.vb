@@ -1,0 +1,13 @@
+Partial Public Class MasterDetailHide
+    Inherits Telerik.Reporting.Report
+
+    Public Sub New()
+        InitializeComponent()
+        ' A failed fill is only logged; construction still succeeds.
+        Try
+            Me.DepartmentListTableAdapter1.Fill(Me.DepartmentList.DepartmentListTable)
+        Catch ex As Exception
+            System.Diagnostics.Debug.WriteLine(ex.Message)
+        End Try
+    End Sub
+End Class
