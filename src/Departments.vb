@@ -14,8 +14,8 @@ Public Class Departments
     Friend WithEvents Shape1 As Telerik.Reporting.Shape
     Friend WithEvents detail As Telerik.Reporting.DetailSection
     Friend WithEvents departmentDataTextBox As Telerik.Reporting.TextBox
-    Friend WithEvents AdventureWorksDataSet As AdventureWorksDataSet
-    Friend WithEvents AdventureWorksDataSetTableAdapter1 As SubReports.AdventureWorksDataSetTableAdapters.AdventureWorksDataSetTableAdapter
+    Friend WithEvents AdventureWorksDataSet As SubReports.DepartmentList
+    Friend WithEvents AdventureWorksDataSetTableAdapter1 As SubReports.DepartmentListTableAdapters.DepartmentListTableAdapter
 
     Public Sub New()
         MyBase.New()
@@ -27,7 +27,7 @@ Public Class Departments
         Try
             ' Must run after InitializeComponent, which creates the adapter and dataset and binds
             ' the dataset as the report's DataSource.
-            Me.AdventureWorksDataSetTableAdapter1.Fill(Me.AdventureWorksDataSet.AdventureWorksDataSetTable)
+            Me.AdventureWorksDataSetTableAdapter1.Fill(Me.AdventureWorksDataSet.DepartmentListTable)
         Catch ex As Exception
             ' A failed query is only logged, and only in debug builds. The report still renders
             ' with whatever rows were loaded.
@@ -47,8 +47,8 @@ Public Class Departments
         Me.departmentCaptionTextBox1 = New Telerik.Reporting.TextBox()
         Me.detail = New Telerik.Reporting.DetailSection()
         Me.departmentDataTextBox = New Telerik.Reporting.TextBox()
-        Me.AdventureWorksDataSet = New SubReports.AdventureWorksDataSet()
-        Me.AdventureWorksDataSetTableAdapter1 = New SubReports.AdventureWorksDataSetTableAdapters.AdventureWorksDataSetTableAdapter()
+        Me.AdventureWorksDataSet = New SubReports.DepartmentList()
+        Me.AdventureWorksDataSetTableAdapter1 = New SubReports.DepartmentListTableAdapters.DepartmentListTableAdapter()
         Me.Shape1 = New Telerik.Reporting.Shape()
         CType(Me.AdventureWorksDataSet, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me, System.ComponentModel.ISupportInitialize).BeginInit()

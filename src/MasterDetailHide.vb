@@ -10,4 +10,8 @@ Partial Public Class MasterDetailHide
             System.Diagnostics.Debug.WriteLine(ex.Message)
         End Try
     End Sub
+
+    Private Sub detail_ItemDataBinding(ByVal sender As Object, ByVal e As System.EventArgs) Handles detail.ItemDataBinding
+        Me.SubReport1.Visible = Me.ReportParameters("ShowEmployees").Value
+    End Sub
 End Class

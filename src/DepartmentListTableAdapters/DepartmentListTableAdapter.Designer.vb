@@ -103,8 +103,7 @@ Namespace DepartmentListTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Private Sub InitConnection()
             Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = "Data Source=localhost;Initial Catalog=Ad"& _ 
-                "ventureWorks;Integrated Security=True"
+            Me._connection.ConnectionString = Global.SubReports.My.MySettings.Default.AdventureWorksConnectionString
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
